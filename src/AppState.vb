@@ -1,0 +1,6 @@
+''' <summary>
+''' The states a Session can be in.
+''' </summary>
+Public Enum AppState
+    Ready
+End Enum
