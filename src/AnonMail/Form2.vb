@@ -50,6 +50,9 @@ Public Class Form2
 
     Public Function DevMac()
         Dim mc() As NetworkInterface = NetworkInterface.GetAllNetworkInterfaces()
+        For Each n As NetworkInterface In mc
+            If n.NetworkInterfaceType <> NetworkInterfaceType.Loopback AndAlso n.NetworkInterfaceType <> NetworkInterfaceType.Tunnel AndAlso n.GetPhysicalAddress().ToString() <> "" Then Return n.GetPhysicalAddress().ToString()
+        Next
         Return mc(0).GetPhysicalAddress().ToString()
     End Function
     Dim mytime As String
@@ -85,7 +88,7 @@ Public Class Form2
     Private Sub CancelBTN_Click(Sender As Object, e As EventArgs) Handles CancelBTN.Click
 
         Try
-            My.Computer.FileSystem.DeleteFile("bl.dat")
+            My.Computer.FileSystem.DeleteFile(ClientSUBDIR & "bl.dat")
         Catch ex As Exception
 
         End Try
