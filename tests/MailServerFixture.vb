@@ -42,6 +42,24 @@ Public Class MailServerFixture
         Loop
     End Sub
 
+    ''' <summary>
+    ''' Runs the action, closing the message box that it shows; returns the box's title, or Nothing if none showed.
+    ''' </summary>
+    Public Shared Function MessageShownBy(ByVal action As Action) As String
+        Dim title As String = Nothing
+        Using timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(open) open.Modal).ToList()
+                                           title = f.Text
+                                           f.Close()
+                                       Next
+                                   End Sub
+            timer.Start()
+            action()
+        End Using
+        Return title
+    End Function
+
     Public Shared Sub CloseAllForms()
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             f.Close()

@@ -61,9 +61,18 @@ Public Class WriteMailTests
     Public Sub SendToABadNameUploadsNothing(ByVal target As String)
         Dim f = OpenWriteMail("")
         f.Controls("TargetMAC").Text = target
-        CType(f.Controls("SendBTN"), Button).PerformClick()
+        Assert.Equal("Invalid recipient", MailServerFixture.MessageShownBy(AddressOf CType(f.Controls("SendBTN"), Button).PerformClick))
         Assert.True(f.IsDisposed)
         Assert.Equal({"svc_blacklist.txt"}, Directory.GetFiles(server.MailFolder).Select(AddressOf Path.GetFileName))
+    End Sub
+
+    <Fact>
+    Public Sub SendThatFailsSaysSo()
+        Dim f = OpenWriteMail("")
+        Directory.CreateDirectory(Path.Combine(server.MailFolder, "carol.txt"))
+        f.Controls("TargetMAC").Text = "carol"
+        Assert.Equal("Network error", MailServerFixture.MessageShownBy(AddressOf CType(f.Controls("SendBTN"), Button).PerformClick))
+        Directory.Delete(Path.Combine(server.MailFolder, "carol.txt"))
     End Sub
 
     <Fact>

@@ -66,6 +66,7 @@ Public Class Form2
 
         Dim tarmac As String = TargetMAC.Text 'UPLOAD
         If tarmac.IndexOfAny(Path.GetInvalidFileNameChars()) >= 0 OrElse tarmac.Contains("%") Then
+            MsgBox("Could not send your mail. Check the recipient.", MsgBoxStyle.OkOnly, "Invalid recipient")
             Me.Close()
             Return
         End If
@@ -80,6 +81,7 @@ Public Class Form2
             My.Computer.Network.UploadFile(ClientSUBDIR & ClientSendFN & tarmac & ".anmsend", FTP & SVR & tarmac & ".txt", HOST, PW, False, 15000)
             Me.Close()
         Catch ex As Exception
+            MsgBox("Could not send your mail. Check your internet connection.", MsgBoxStyle.OkOnly, "Network error")
             Me.Close()
         End Try
 
