@@ -53,6 +53,15 @@ Public Class WriteMailTests
         Assert.Equal({"Sent by: " & f.DevMac(), "To: bob", "Subject: Hello"}, sent.Skip(1).Take(3))
         Assert.Equal({"first line", "second line"}, sent.Skip(5))
         Assert.Equal(File.ReadAllText(Path.Combine(server.MailFolder, "bob.txt")), File.ReadAllText("send_bob.anmsend"))
+
+        ' A second mail to bob comes after the first, which is kept
+        Dim g = OpenWriteMail("")
+        g.Controls("TargetMAC").Text = "bob"
+        g.Controls("Message").Text = "third line"
+        CType(g.Controls("SendBTN"), Button).PerformClick()
+        Dim both() As String = File.ReadAllLines(Path.Combine(server.MailFolder, "bob.txt"))
+        Assert.Equal(sent, both.Take(sent.Length))
+        Assert.Equal({"To: bob", "Subject: ", "_ _ _ _ _ _ _ _ _ _ _ _ _ _ _ _", "third line"}, both.Skip(sent.Length + 2))
     End Sub
 
     <Theory>

@@ -77,8 +77,17 @@ Public Class Form2
             & "_ _ _ _ _ _ _ _ _ _ _ _ _ _ _ _" & Environment.NewLine _
             & Message.Text
         Try
-            My.Computer.FileSystem.WriteAllText(ClientSUBDIR & ClientSendFN & tarmac & ".anmsend", fin, False)
-            My.Computer.Network.UploadFile(ClientSUBDIR & ClientSendFN & tarmac & ".anmsend", FTP & SVR & tarmac & ".txt", HOST, PW, False, 15000)
+            My.Computer.FileSystem.WriteAllText(ClientSUBDIR & ClientSendFN & tarmac & ".anmsend", fin & Environment.NewLine, False, New Text.UTF8Encoding(False))
+            ' Appends, so that an earlier mail to the same recipient is kept
+            Dim upload As Net.FtpWebRequest = Net.WebRequest.Create(FTP & SVR & tarmac & ".txt")
+            upload.Method = Net.WebRequestMethods.Ftp.AppendFile
+            upload.Credentials = New Net.NetworkCredential(HOST, PW)
+            upload.Timeout = 15000
+            Dim data() As Byte = File.ReadAllBytes(ClientSUBDIR & ClientSendFN & tarmac & ".anmsend")
+            Using s As Stream = upload.GetRequestStream()
+                s.Write(data, 0, data.Length)
+            End Using
+            upload.GetResponse().Close()
             Me.Close()
         Catch ex As Exception
             MsgBox("Could not send your mail. Check your internet connection.", MsgBoxStyle.OkOnly, "Network error")
