@@ -4,14 +4,14 @@ Namespace AnonMail
 Public Class startup
 
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub startup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 
     ''' <summary>
     ''' Starting on Shown, not Load, counts the five seconds from when the splash is visible.
     ''' </summary>
-    Private Sub Form1_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub startup_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Timer1.Enabled = True
     End Sub
 
