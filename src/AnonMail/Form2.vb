@@ -55,10 +55,8 @@ Public Class Form2
         Next
         Return mc(0).GetPhysicalAddress().ToString()
     End Function
-    Dim mytime As String
     Public Function GetTime()
-        mytime = Now.Day & "." & Now.Month & "." & Now.Year & "++" & Now.Hour & ":" & Now.Minute & ":" & Now.Second
-        Return mytime.ToString()
+        Return Now.Day & "." & Now.Month & "." & Now.Year & "++" & Now.Hour & ":" & Now.Minute & ":" & Now.Second
     End Function
 
 
